@@ -1,0 +1,40 @@
+Partial Public Class Form1
+	Inherits System.Windows.Forms.Form
+
+#Region " Windows Form Designer generated code "
+
+	Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
+		If disposing Then
+			If Not (components Is Nothing) Then
+				components.Dispose()
+			End If
+		End If
+		MyBase.Dispose(disposing)
+	End Sub
+
+	Friend WithEvents Button1 As System.Windows.Forms.Button
+	Private components As System.ComponentModel.IContainer
+	<System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+		Me.Button1 = New System.Windows.Forms.Button
+		Me.SuspendLayout()
+		'
+		'Button1
+		'
+		Me.Button1.Name = "Button1"
+		Me.Button1.TabIndex = 0
+		Me.Button1.Text = "Button1"
+		'
+		'Form1
+		'
+		Me.AutoScaleBaseSize = New System.Drawing.Size(6, 14)
+		Me.ClientSize = New System.Drawing.Size(292, 273)
+		Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.Button1})
+		Me.Name = "Form1"
+		Me.Text = "Form1"
+		Me.ResumeLayout(False)
+
+	End Sub
+
+#End Region
+
+End Class

@@ -1,0 +1,353 @@
+using System;
+using System.ComponentModel;
+using System.Diagnostics;
+using System.Drawing;
+using System.Runtime.CompilerServices;
+using System.Windows.Forms;
+using Microsoft.VisualBasic;
+using Microsoft.VisualBasic.CompilerServices;
+
+namespace ex0614;
+
+public class Form1 : Form
+{
+    private string strInput;
+
+    private string Code;
+
+    private string Record;
+
+    private string c;
+
+    private int i;
+
+    private int length;
+
+    private int iAsc;
+
+    private IContainer components;
+
+    [AccessedThroughProperty("Button2")]
+    private Button _Button2;
+
+    [AccessedThroughProperty("Button1")]
+    private Button _Button1;
+
+    [AccessedThroughProperty("TextBox2")]
+    private TextBox _TextBox2;
+
+    [AccessedThroughProperty("TextBox1")]
+    private TextBox _TextBox1;
+
+    [AccessedThroughProperty("TextBox3")]
+    private TextBox _TextBox3;
+
+    [AccessedThroughProperty("Button3")]
+    private Button _Button3;
+
+    [AccessedThroughProperty("Label1")]
+    private Label _Label1;
+
+    internal virtual Button Button1
+    {
+        get
+        {
+            return _Button1;
+        }
+        // The setter moves the Click handler from the old button to the new one, so reassigning
+        // the property never leaves the handler attached twice.
+        [MethodImpl(MethodImplOptions.Synchronized)]
+        set
+        {
+            if (_Button1 != null)
+                _Button1.Click -= Button1_Click;
+            _Button1 = value;
+            if (_Button1 != null)
+                _Button1.Click += Button1_Click;
+        }
+    }
+
+    internal virtual TextBox TextBox2
+    {
+        get
+        {
+            return _TextBox2;
+        }
+        [MethodImpl(MethodImplOptions.Synchronized)]
+        set
+        {
+            if (_TextBox2 != null)
+            {
+            }
+            _TextBox2 = value;
+            if (_TextBox2 != null)
+            {
+            }
+        }
+    }
+
+    [STAThread]
+    public static void Main()
+    {
+        Application.Run(new Form1());
+    }
+
+    internal virtual TextBox TextBox1
+    {
+        get
+        {
+            return _TextBox1;
+        }
+        [MethodImpl(MethodImplOptions.Synchronized)]
+        set
+        {
+            if (_TextBox1 != null)
+            {
+            }
+            _TextBox1 = value;
+            if (_TextBox1 != null)
+            {
+            }
+        }
+    }
+
+    internal virtual Label Label1
+    {
+        get
+        {
+            return _Label1;
+        }
+        [MethodImpl(MethodImplOptions.Synchronized)]
+        set
+        {
+            if (_Label1 != null)
+            {
+            }
+            _Label1 = value;
+            if (_Label1 != null)
+            {
+            }
+        }
+    }
+
+    internal virtual Button Button3
+    {
+        get
+        {
+            return _Button3;
+        }
+        [MethodImpl(MethodImplOptions.Synchronized)]
+        set
+        {
+            if (_Button3 != null)
+                _Button3.Click -= Button3_Click;
+            _Button3 = value;
+            if (_Button3 != null)
+                _Button3.Click += Button3_Click;
+        }
+    }
+
+    internal virtual TextBox TextBox3
+    {
+        get
+        {
+            return _TextBox3;
+        }
+        [MethodImpl(MethodImplOptions.Synchronized)]
+        set
+        {
+            if (_TextBox3 != null)
+            {
+            }
+            _TextBox3 = value;
+            if (_TextBox3 != null)
+            {
+            }
+        }
+    }
+
+    internal virtual Button Button2
+    {
+        get
+        {
+            return _Button2;
+        }
+        [MethodImpl(MethodImplOptions.Synchronized)]
+        set
+        {
+            if (_Button2 != null)
+            {
+            }
+            _Button2 = value;
+            if (_Button2 != null)
+            {
+            }
+        }
+    }
+
+    public Form1()
+    {
+        // Load is subscribed before InitializeComponent, so the handler is in place before any
+        // controls are created.
+        base.Load += Form1_Load;
+        InitializeComponent();
+    }
+
+    protected override void Dispose(bool disposing)
+    {
+        if (disposing)
+            components?.Dispose();
+        base.Dispose(disposing);
+    }
+
+    [DebuggerStepThrough]
+    private void InitializeComponent()
+    {
+        Label1 = new System.Windows.Forms.Label();
+        Button1 = new System.Windows.Forms.Button();
+        Button2 = new System.Windows.Forms.Button();
+        Button3 = new System.Windows.Forms.Button();
+        TextBox1 = new System.Windows.Forms.TextBox();
+        TextBox2 = new System.Windows.Forms.TextBox();
+        TextBox3 = new System.Windows.Forms.TextBox();
+        SuspendLayout();
+        System.Windows.Forms.Label label = Label1;
+        System.Drawing.Point location = new System.Drawing.Point(0, 8);
+        label.Location = location;
+        Label1.Name = "Label1";
+        Label1.TabIndex = 0;
+        Label1.Text = "输入字符串";
+        Button1.Font = new System.Drawing.Font("宋体", 9f, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, 134);
+        System.Windows.Forms.Button button = Button1;
+        location = new System.Drawing.Point(8, 32);
+        button.Location = location;
+        Button1.Name = "Button1";
+        System.Windows.Forms.Button button2 = Button1;
+        System.Drawing.Size size = new System.Drawing.Size(48, 23);
+        button2.Size = size;
+        Button1.TabIndex = 1;
+        Button1.Text = "加密";
+        Button2.Font = new System.Drawing.Font("宋体", 9f, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, 134);
+        System.Windows.Forms.Button button3 = Button2;
+        location = new System.Drawing.Point(8, 64);
+        button3.Location = location;
+        Button2.Name = "Button2";
+        System.Windows.Forms.Button button4 = Button2;
+        size = new System.Drawing.Size(48, 23);
+        button4.Size = size;
+        Button2.TabIndex = 2;
+        Button2.Text = "解密";
+        Button3.Font = new System.Drawing.Font("宋体", 9f, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, 134);
+        System.Windows.Forms.Button button5 = Button3;
+        location = new System.Drawing.Point(8, 96);
+        button5.Location = location;
+        Button3.Name = "Button3";
+        System.Windows.Forms.Button button6 = Button3;
+        size = new System.Drawing.Size(48, 23);
+        button6.Size = size;
+        Button3.TabIndex = 3;
+        Button3.Text = "清屏";
+        TextBox1.Font = new System.Drawing.Font("宋体", 10.5f, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, 134);
+        System.Windows.Forms.TextBox textBox = TextBox1;
+        location = new System.Drawing.Point(72, 8);
+        textBox.Location = location;
+        TextBox1.Name = "TextBox1";
+        System.Windows.Forms.TextBox textBox2 = TextBox1;
+        size = new System.Drawing.Size(208, 23);
+        textBox2.Size = size;
+        TextBox1.TabIndex = 4;
+        TextBox1.Text = "";
+        TextBox2.Font = new System.Drawing.Font("宋体", 10.5f, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, 134);
+        System.Windows.Forms.TextBox textBox3 = TextBox2;
+        location = new System.Drawing.Point(72, 40);
+        textBox3.Location = location;
+        TextBox2.Name = "TextBox2";
+        System.Windows.Forms.TextBox textBox4 = TextBox2;
+        size = new System.Drawing.Size(208, 23);
+        textBox4.Size = size;
+        TextBox2.TabIndex = 5;
+        TextBox2.Text = "";
+        TextBox3.Font = new System.Drawing.Font("宋体", 10.5f, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, 134);
+        System.Windows.Forms.TextBox textBox5 = TextBox3;
+        location = new System.Drawing.Point(72, 72);
+        textBox5.Location = location;
+        TextBox3.Name = "TextBox3";
+        System.Windows.Forms.TextBox textBox6 = TextBox3;
+        size = new System.Drawing.Size(208, 23);
+        textBox6.Size = size;
+        TextBox3.TabIndex = 6;
+        TextBox3.Text = "";
+        System.Windows.Forms.Form form = this;
+        size = new System.Drawing.Size(6, 14);
+        form.AutoScaleBaseSize = size;
+        System.Windows.Forms.Form form2 = this;
+        size = new System.Drawing.Size(292, 273);
+        form2.ClientSize = size;
+        ((System.Windows.Forms.Control)this).Controls.AddRange(new System.Windows.Forms.Control[7] { TextBox3, TextBox2, TextBox1, Button3, Button2, Button1, Label1 });
+        ((System.Windows.Forms.Control)this).Name = "Form1";
+        ((System.Windows.Forms.Control)this).Text = "Form1";
+        ResumeLayout(false);
+    }
+
+    private void Form1_Load(object sender, EventArgs e)
+    {
+    }
+
+    /// <summary>
+    /// Clears the input and both output boxes. Button2 has no Click handler attached, so this
+    /// button and Button1 are the only ones that act.
+    /// </summary>
+    private void Button3_Click(object sender, EventArgs e)
+    {
+        TextBox1.Text = "";
+        TextBox2.Text = "";
+        TextBox3.Text = "";
+    }
+
+    private void Button1_Click(object sender, EventArgs e)
+    {
+        string strPut = TextBox1.Text;
+        // Only trailing spaces are dropped before counting, so leading spaces still count and are
+        // copied through. For "ab  " the loop runs twice. Empty or all-space input gives an empty
+        // result.
+        int num = Strings.Len(Strings.RTrim(strPut));
+        string str = "";
+        int num2 = 1;
+        int num3 = num;
+        // Mid is 1-based, so i runs from 1 to the trimmed length inclusive.
+        for (int i = num2; i <= num3; i++)
+        {
+            string chrPut = Strings.Mid(strPut, i, 1);
+            string stringType = chrPut;
+            // The comparison is ordinal (TextCompare false), so only the 26 uppercase ASCII
+            // letters take this branch. Lowercase letters fall through to the next test.
+            if (Conversions.ToBoolean(Operators.AndObject(Operators.CompareString(stringType, "A", TextCompare: false) >= 0, Operators.CompareString(stringType, "Z", TextCompare: false) <= 0)))
+            {
+                // Shift forward five places. The checked context would throw on overflow, but the
+                // sum stays between 70 and 95 here.
+                int num4 = checked(Strings.Asc(chrPut) + 5);
+                // Wrap within the uppercase range. For example 'X' (88) becomes 93, and 93 - 26 =
+                // 67, which is 'C'.
+                if (num4 > Strings.Asc("Z"))
+                    num4 = checked(num4 - 26);
+                str += StringType.FromChar(Strings.Chr(num4));
+            }
+            else if (Conversions.ToBoolean(Operators.AndObject(Operators.CompareString(stringType, "a", TextCompare: false) >= 0, Operators.CompareString(stringType, "z", TextCompare: false) <= 0)))
+            {
+                int num5 = checked(Strings.Asc(chrPut) + 5);
+                // 122 is the code of 'z'. For example 'y' (121) becomes 126, and 126 - 26 = 100,
+                // which is 'd'.
+                if (num5 > 122)
+                    num5 = checked(num5 - 26);
+                str += StringType.FromChar(Strings.Chr(num5));
+            }
+            else
+            {
+                // Digits, punctuation, spaces and non-ASCII characters are copied unchanged.
+                str += chrPut;
+            }
+        }
+        // The result only goes to TextBox2, and TextBox1 keeps the typed text.
+        TextBox2.Text = str;
+    }
+}
