@@ -55,6 +55,8 @@ namespace ex0602
 		}
 
 		// Required by the Windows Form Designer
+		private System.ComponentModel.IContainer components = null;
+
 		// It can be modified using the Windows Form Designer.  
 		// Do not modify it using the code editor.
 

@@ -281,6 +281,19 @@ namespace ex0910
             }
         }
 
+        private void Button2_Click(object sender, EventArgs e)
+        {
+            if (position < recordnumber)
+            {
+                position = checked(position + 1);
+                display();
+            }
+            else if (position > 0)
+            {
+                Interaction.MsgBox("这是最后一个记录", MsgBoxStyle.OkOnly, "");
+            }
+        }
+
         private void Button4_Click(object sender, EventArgs e)
         {
             recordvar.EmName = TextBox1.Text;
