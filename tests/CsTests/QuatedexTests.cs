@@ -1,0 +1,14 @@
+using Xunit;
+
+namespace CsTests
+{
+    public class QuatedexTests
+    {
+        [Fact]
+        public void PrimeTestOfTypedNumber()
+        {
+            var shown = Ui.Answer(() => new quatedex.Form1().Show(), "29");
+            Assert.Equal(new[] { " 29是一个素数" }, shown);
+        }
+    }
+}
