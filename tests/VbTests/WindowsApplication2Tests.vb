@@ -11,6 +11,10 @@ Public Class WindowsApplication2Tests
         form.a3.Text = "2"
         form.b1.PerformClick()
         Assert.Equal({"2", "1"}, {form.a4.Text, form.a5.Text})
+        form.a2.Text = "0"
+        form.a3.Text = "1"
+        form.b1.PerformClick()
+        Assert.Equal({"error", "also error"}, {form.a4.Text, form.a5.Text})
     End Sub
 
     Public Shared Sub ClickExit()
