@@ -10,7 +10,7 @@ Public Class Form1
         Dim i As Integer
         i = 1
         While (True)
-            ProgressBar1.Value = i
+            Invoke(Sub() ProgressBar1.Value = i)
             i = i + 1
             ' Wraps before 10000, so the bar value cycles through 1 to 9999 and stays within its
             ' Maximum of 10000.
@@ -22,7 +22,7 @@ Public Class Form1
         Dim i As Integer
         i = 1
         While (True)
-            ProgressBar2.Value = i
+            Invoke(Sub() ProgressBar2.Value = i)
             i = i + 1
             If i = 10000 Then i = 1
         End While
