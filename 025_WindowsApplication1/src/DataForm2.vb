@@ -95,14 +95,20 @@ Public Class DataForm2
         ' Position is zero-based; Position 2 of 5 rows shows "3 的 5", and an empty list (Position
         ' -1) shows "0 的 0".
         lblNavLocation.Text = (BindingContext.Item(objDataSet1, "detail").Position + 1).ToString & " 的 " & BindingContext.Item(objDataSet1, "detail").Count.ToString
+        ' Mono's CurrencyManager begins no edit when the row changes, so the shown row's edit is begun
+        ' here, for 取消 (CancelCurrentEdit) to undo.
+        If BindingContext.Item(objDataSet1, "detail").Count > 0 Then CType(BindingContext.Item(objDataSet1, "detail").Current, System.ComponentModel.IEditableObject).BeginEdit()
 
     End Sub
 
     '全部取消
     Private Sub btnCancelAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancelAll.Click
         ' Restores every table to its last AcceptChanges state: added rows vanish and deleted rows
-        ' return.
+        ' return. A row just added stays outside the table until its edit ends, so the current edit
+        ' is cancelled as well, which also shows the restored row in the boxes.
         objDataSet1.RejectChanges()
+        BindingContext.Item(objDataSet1, "detail").CancelCurrentEdit()
+        objDataSet1_PositionChanged()
     End Sub
 
     Public Sub UpdateDataSet()

@@ -63,6 +63,9 @@ Public Class DataForm3
     ''' </summary>
     Private Sub objDataSet1_PositionChanged()
         lblNavLocation.Text = (BindingContext(objDataSet1, "detail").Position + 1).ToString & " 的 " & BindingContext(objDataSet1, "detail").Count.ToString
+        ' Mono's CurrencyManager begins no edit when the row changes, so the shown row's edit is begun
+        ' here, for 取消 (CancelCurrentEdit) to undo.
+        If BindingContext(objDataSet1, "detail").Count > 0 Then CType(BindingContext(objDataSet1, "detail").Current, System.ComponentModel.IEditableObject).BeginEdit()
     End Sub
 
 End Class
