@@ -12,12 +12,12 @@ Public Class Form1
     ''' </summary>
     Public Sub showposition()
         Dim tablenum As Integer
-        tablenum = Me.BindingContext.Item(DataSet11, "detail").Count
+        tablenum = Me.BindingContext.Item(Addressdetail11, "detail").Count
         If tablenum = 0 Then
             lblposition.Text = "没有任何记录"
         Else
             Dim num As Integer
-            num = Me.BindingContext.Item(DataSet11, "detail").Position + 1
+            num = Me.BindingContext.Item(Addressdetail11, "detail").Position + 1
             lblposition.Text = headstr & "共" & tablenum.ToString & _
                             "条记录，当前为第" & num.ToString & "条，id为"
         End If
@@ -57,21 +57,37 @@ Public Class Form1
 
     Private Sub btnprevious_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnprevious.Click
         ' Stops at the first row rather than going to -1.
-        If Me.BindingContext.Item(DataSet11, "detail").Position >= 1 Then
-            Me.BindingContext.Item(DataSet11, "detail").Position -= 1
+        If Me.BindingContext.Item(Addressdetail11, "detail").Position >= 1 Then
+            Me.BindingContext.Item(Addressdetail11, "detail").Position -= 1
         Else
-            Me.BindingContext.Item(DataSet11, "detail").Position = 0
+            Me.BindingContext.Item(Addressdetail11, "detail").Position = 0
         End If
+        showposition()
+    End Sub
+
+    Private Sub btnfirst_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnfirst.Click
+        Me.BindingContext.Item(Addressdetail11, "detail").Position = 0
+        showposition()
+    End Sub
+
+    Private Sub btnnext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnnext.Click
+        ' The binding manager stops at the last row.
+        Me.BindingContext.Item(Addressdetail11, "detail").Position += 1
+        showposition()
+    End Sub
+
+    Private Sub btnlast_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnlast.Click
+        Me.BindingContext.Item(Addressdetail11, "detail").Position = Me.BindingContext.Item(Addressdetail11, "detail").Count - 1
         showposition()
     End Sub
 
     Private Sub btnexit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnexit.Click
         Dim i As Integer
         showposition()
-        If Me.BindingContext.Item(DataSet11, "detail").Position <> i Then
-            Me.BindingContext.Item(DataSet11, "detail").Position -= 1
+        If Me.BindingContext.Item(Addressdetail11, "detail").Position <> i Then
+            Me.BindingContext.Item(Addressdetail11, "detail").Position -= 1
         Else
-            Me.BindingContext.Item(DataSet11, "detail").Position = 0
+            Me.BindingContext.Item(Addressdetail11, "detail").Position = 0
         End If
     End Sub
 
@@ -81,7 +97,7 @@ Public Class Form1
         ' caption string breaks this branch test.
         If btnadd.Text = "确认" Then
             Dim i As Integer
-            i = Me.BindingContext.Item(DataSet11, "detail").Position
+            i = Me.BindingContext.Item(Addressdetail11, "detail").Position
             If MessageBox.Show("确定添加吗?", "我的通讯录-确认", MessageBoxButtons.OKCancel) = DialogResult.OK Then
 
                 If Trim(txtname.Text) = "" Then
@@ -219,6 +235,9 @@ Public Class Form1
             setall(True)
             btnmodify.Text = "修改"
             btnadd.Enabled = True
+        ElseIf btnmodify.Text = "修改" Then
+            btnmodify.Text = "确认"
+            setall(False)
         End If
 
         If btnmodify.Text = "确认" Then
@@ -294,5 +313,14 @@ Public Class Form1
         OleDbConnection1.Close()
         headstr = "该通讯录"
         showposition()
+    End Sub
+
+    Private Sub brower_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles brower.SelectedIndexChanged
+        ' The 高级查询 tab opens the search form, which searches through this form's connection.
+        If brower.SelectedTab Is TabPage2 Then
+            Dim frm As New search
+            frm.Owner = Me
+            frm.Show()
+        End If
     End Sub
 End Class
