@@ -422,6 +422,8 @@ namespace ex0809
 			// that list changes which position each button reports; a button not in the collection
 			// gives -1.
 			int position = ToolBar1.Buttons.IndexOf(e.Button);
+			// Position 1 is tbtime ("显示系统时间"): it starts the clock in StpnlTime.
+			if (position == 1) Timer1.Enabled = true;
 		}
 		
 		private void Timer1_Tick(System.Object sender, System.EventArgs e)
