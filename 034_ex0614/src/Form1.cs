@@ -176,12 +176,10 @@ public class Form1 : Form
         set
         {
             if (_Button2 != null)
-            {
-            }
+                _Button2.Click -= Button2_Click;
             _Button2 = value;
             if (_Button2 != null)
-            {
-            }
+                _Button2.Click += Button2_Click;
         }
     }
 
@@ -294,8 +292,7 @@ public class Form1 : Form
     }
 
     /// <summary>
-    /// Clears the input and both output boxes. Button2 has no Click handler attached, so this
-    /// button and Button1 are the only ones that act.
+    /// Clears the input and both output boxes.
     /// </summary>
     private void Button3_Click(object sender, EventArgs e)
     {
@@ -349,5 +346,21 @@ public class Form1 : Form
         }
         // The result only goes to TextBox2, and TextBox1 keeps the typed text.
         TextBox2.Text = str;
+    }
+
+    // Decrypts TextBox2 into TextBox3: each letter shifts back five places within its case.
+    private void Button2_Click(object sender, EventArgs e)
+    {
+        string str = "";
+        foreach (char chrPut in TextBox2.Text)
+        {
+            if (chrPut >= 'A' && chrPut <= 'Z')
+                str += (char)((chrPut - 'A' + 21) % 26 + 'A');
+            else if (chrPut >= 'a' && chrPut <= 'z')
+                str += (char)((chrPut - 'a' + 21) % 26 + 'a');
+            else
+                str += chrPut;
+        }
+        TextBox3.Text = str;
     }
 }
