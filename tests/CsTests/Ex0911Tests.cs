@@ -1,0 +1,34 @@
+using System;
+using System.IO;
+using Xunit;
+
+namespace CsTests
+{
+    public class Ex0911Tests
+    {
+        [Fact]
+        public void WrittenRecordsAreReadBack()
+        {
+            var old = Environment.CurrentDirectory;
+            Environment.CurrentDirectory = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName;
+            try
+            {
+                var form = new ex0911.Form1();
+                form.Show();
+                Ui.Answer(() => form.Button1.PerformClick(), "1", "Zhang", "y", "2", "Li", "N");
+                form.Button2.PerformClick();
+                Assert.Equal("1 Zhang\r\n2 Li\r\n", form.TextBox1.Text);
+            }
+            finally { Environment.CurrentDirectory = old; }
+        }
+
+        [Fact]
+        public void Button3ClosesTheForm()
+        {
+            var form = new ex0911.Form1();
+            form.Show();
+            form.Button3.PerformClick();
+            Assert.True(form.IsDisposed);
+        }
+    }
+}
