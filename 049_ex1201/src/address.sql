@@ -1,12 +1,12 @@
 create table detail (
     id integer primary key autoincrement,
-    name text,
-    birth date,
-    email text,
-    phone text,
-    mobile text,
-    bp text,
-    address text,
-    pc text,
-    demo text
+    name text collate jet,
+    birth date check (birth is null or isdate(birth)),
+    email text collate jet,
+    phone text collate jet,
+    mobile text collate jet,
+    bp text collate jet,
+    address text collate jet,
+    pc text collate jet,
+    demo text collate jet
 );

@@ -32,7 +32,8 @@ Public Class Ex1201Tests
         If Not seed Then Return form
         Using db As New SqliteConnection("Data Source=F:\vb.app\ch12\ex1201\bin\address.mdb;Pooling=False"), cmd = db.CreateCommand()
             db.Open()
-            cmd.CommandText = "insert into detail(name, birth, phone, address) values ('张三', '1990-01-01', '010-1234', '北京路1号'), " &
+            ' The schema's date check calls isdate, which only the program's own connection has.
+            cmd.CommandText = "pragma ignore_check_constraints = on; insert into detail(name, birth, phone, address) values ('张三', '1990-01-01', '010-1234', '北京路1号'), " &
                 "('李四', '1985-05-06', '021-5555', '上海路2号'), ('王五', '1970-12-31', '', '北京路3号')"
             cmd.ExecuteNonQuery()
         End Using
@@ -92,6 +93,36 @@ Public Class Ex1201Tests
         Assert.Equal({"添加", "南京路4号 "}, {form.btnadd.Text, form.txtaddress.Text})
         Assert.Equal(#8/8/1988#, CDate(form.txtbirth.Text))
         Assert.True(form.txtname.ReadOnly And form.btnmodify.Enabled And form.btnnext.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub FindsAnAddedRowByNameAsJetComparesText()
+        form.btnadd.PerformClick()
+        form.txtname.Text = "ZhangWei"
+        form.txtbirth.Text = "1999-9-9"
+        form.txtaddress.Text = "北京路5号"
+        Ui.Answer(AddressOf form.btnadd.PerformClick, "OK")
+        form.txtsname.Text = "zhangwei"
+        form.btnsearch.PerformClick()
+        Assert.Equal({"搜索结果共1条记录，当前为第1条，id为", "ZhangWei ", "4"}, Shown())
+        form.brower.SelectedTab = form.TabPage2
+        Using search = Application.OpenForms.OfType(Of ex1201.search)().Single()
+            search.txtnm.Text = "ZhangWei"
+            search.txtaddrs.Text = "北京路5号"
+            search.rb1.Checked = True
+            search.btnsch.PerformClick()
+            Assert.Equal(1, CType(search.dgresult.DataSource, DataSet).Tables("detail").Rows.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub RefusesABirthThatIsNotADateAndKeepsTheBook()
+        form.btnadd.PerformClick()
+        form.txtname.Text = "赵六"
+        Assert.Throws(Of SqliteException)(Sub() Ui.Answer(AddressOf form.btnadd.PerformClick, "OK"))
+        form.btnall.PerformClick()
+        Assert.Equal("该通讯录共3条记录，当前为第1条，id为", form.lblposition.Text)
+        Assert.Equal({"张三", "李四", "王五"}, form.Addressdetail11.Tables("detail").Rows.Cast(Of DataRow)().Select(Function(r) r("name")))
     End Sub
 
     <Fact>
