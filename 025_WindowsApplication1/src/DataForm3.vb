@@ -66,6 +66,12 @@ Public Class DataForm3
         ' Mono's CurrencyManager begins no edit when the row changes, so the shown row's edit is begun
         ' here, for 取消 (CancelCurrentEdit) to undo.
         If BindingContext(objDataSet1, "detail").Count > 0 Then CType(BindingContext(objDataSet1, "detail").Current, System.ComponentModel.IEditableObject).BeginEdit()
+        ' Mono's bindings leave their boxes as they were when the list empties, so they are emptied here.
+        If BindingContext(objDataSet1, "detail").Count = 0 Then
+            For Each b As Binding In BindingContext(objDataSet1, "detail").Bindings
+                b.Control.Text = ""
+            Next
+        End If
     End Sub
 
 End Class

@@ -71,12 +71,13 @@ Public Class WindowsApplication1Tests
     End Sub
 
     <Theory, InlineData(GetType(DataForm2)), InlineData(GetType(DataForm3))>
-    Public Sub DeleteRemovesTheCurrentRowAndNothingWhenEmpty(form As Type)
+    Public Sub DeleteRemovesTheCurrentRowAndEmptiesTheBoxesWithTheLast(form As Type)
         Using f = Open(form, "Zhang", "Li", "Zhao")
             Press(f, "btnNavFirst", "btnNavNext", "btnDelete")
             Assert.Equal("Zhang,Zhao 2 的 2 Zhao", State(f))
             Press(f, "btnDelete", "btnDelete", "btnDelete")
-            Assert.StartsWith(" 0 的 0", State(f))
+            Assert.Equal(" 0 的 0 ", State(f))
+            Assert.All(f.Controls.OfType(Of TextBox)(), Sub(box) Assert.Equal("", box.Text))
         End Using
     End Sub
 
