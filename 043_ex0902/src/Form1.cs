@@ -98,8 +98,7 @@ namespace ex0902
 			// Ends the header row, since neither Print call wrote a line break.
 			Microsoft.VisualBasic.FileSystem.PrintLine(1);
 			Microsoft.VisualBasic.FileSystem.PrintLine(1, new object[] {Microsoft.VisualBasic.FileSystem.TAB(2), "张得功", Microsoft.VisualBasic.FileSystem.TAB(10), 25, Microsoft.VisualBasic.FileSystem.TAB(16), "科长", Microsoft.VisualBasic.FileSystem.TAB(24), "劳动科", Microsoft.VisualBasic.FileSystem.TAB(32), "北京"});
-			// Print adds no line break, so the next click's header starts on this row.
-			Microsoft.VisualBasic.FileSystem.Print(1, new object[] {Microsoft.VisualBasic.FileSystem.TAB(2), "李得胜", Microsoft.VisualBasic.FileSystem.TAB(10), 32, Microsoft.VisualBasic.FileSystem.TAB(16), "处长", Microsoft.VisualBasic.FileSystem.TAB(24), "科研处", Microsoft.VisualBasic.FileSystem.TAB(32), "上海"});
+			Microsoft.VisualBasic.FileSystem.PrintLine(1, new object[] {Microsoft.VisualBasic.FileSystem.TAB(2), "李得胜", Microsoft.VisualBasic.FileSystem.TAB(10), 32, Microsoft.VisualBasic.FileSystem.TAB(16), "处长", Microsoft.VisualBasic.FileSystem.TAB(24), "科研处", Microsoft.VisualBasic.FileSystem.TAB(32), "上海"});
 
 			Microsoft.VisualBasic.FileSystem.FileClose(1);
 		}
