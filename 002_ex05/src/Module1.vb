@@ -16,7 +16,7 @@ Module Module1
             ' The {0:C} currency format follows the current culture.
             Str = Str & Year & vbTab & String.Format("{0:C}", Amt) & vbCrLf
         Next Year
-        MessageBox.Show(Str, "comp interest", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        MessageBox.Show(Str, "comp interest", MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 
 End Module
