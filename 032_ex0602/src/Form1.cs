@@ -15,11 +15,12 @@ namespace ex0602
 		public void DelayLoop(int DelayTime)
 		{
 			int ThisTime;
-			// Timer counts seconds since midnight, so a target past 86400 lies in the next day.
+			// Timer counts seconds since midnight and never reaches 86400, so a target at or past 86400
+			// lies in the next day.
 			ThisTime = (int) Microsoft.VisualBasic.DateAndTime.Timer + DelayTime;
-			if (ThisTime > 24 * 3600)
+			if (ThisTime >= 24 * 3600)
 			{
-				// For example, 86398 + 5 = 86403 becomes 3 seconds after midnight.
+				// For example, 86398 + 5 = 86403 becomes 3 seconds after midnight, and 86400 becomes 0.
 				ThisTime = ThisTime - 24 * 3600;
 				// Spins until midnight resets Timer to a value at or below the wrapped target.
 				// Without this, the next loop would end at once.
