@@ -256,8 +256,10 @@ namespace ex0910
 
         private void Button3_Click(object sender, EventArgs e)
         {
-            // File number 1 is shared by every handler; opening it again while it is still open
-            // raises an error. Random mode reads and writes whole records of recLen bytes.
+            // File number 1 is shared by every handler, so a file still open from an earlier click
+            // is closed before it is opened again. Random mode reads and writes whole records of
+            // recLen bytes.
+            FileSystem.FileClose(1);
             FileSystem.FileOpen(1, "d:\\temp\\employee.txt", OpenMode.Random, OpenAccess.ReadWrite, OpenShare.Default, recLen);
             // For example, a 300-byte file gives 300 / 30 = 10 records. A trailing partial record
             // is rounded, not dropped.

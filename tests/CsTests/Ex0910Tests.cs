@@ -31,10 +31,18 @@ namespace CsTests
 
         static void Write(ex0910.Form1 f) => Console.Write($"{f.TextBox1.Text.Trim()},{f.TextBox2.Text.Trim()},{f.TextBox3.Text},{f.TextBox4.Text};");
 
-        public static void OpenFile() => Write(Open());
+        // Opens the file, moves on, then opens it again while it is still open.
+        public static void OpenFile()
+        {
+            var form = Open();
+            Write(form);
+            form.Button2.PerformClick();
+            form.Button3.PerformClick();
+            Write(form);
+        }
 
         [Fact]
-        public void OpenShowsRecord1() => Assert.Equal("Name1,Unit1,21,1000;", Run(nameof(OpenFile)));
+        public void OpenShowsRecord1AndCanOpenAgain() => Assert.Equal("Name1,Unit1,21,1000;Name1,Unit1,21,1000;", Run(nameof(OpenFile)));
 
         public static void Browse()
         {
