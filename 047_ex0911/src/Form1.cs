@@ -175,19 +175,29 @@ namespace ex0911
 
         private void Button1_Click(object sender, System.EventArgs e)
         {
+            // Binary mode writes over the file from its start and keeps what lies past the last
+            // record written, so the old file is deleted first.
+            System.IO.File.Delete("d:\\bfile.txt");
             Microsoft.VisualBasic.FileSystem.FileOpen(1, "d:\\bfile.txt", Microsoft.VisualBasic.OpenMode.Binary);
             string InputString;
             bool trueY;
-            do
+            try
             {
-                MyRecord.ID = Microsoft.VisualBasic.CompilerServices.Conversions.ToInteger(Microsoft.VisualBasic.Interaction.InputBox("请输入编号"));
-                MyRecord.Name = Microsoft.VisualBasic.Interaction.InputBox("请输入姓名");
-                Microsoft.VisualBasic.FileSystem.FilePut(1, MyRecord);
-                InputString = Microsoft.VisualBasic.Interaction.InputBox("继续输入吗？（Y/N）");
-                trueY = Microsoft.VisualBasic.CompilerServices.StringType.StrCmp(Microsoft.VisualBasic.CompilerServices.Conversions.ToString(Microsoft.VisualBasic.Strings.UCase(Microsoft.VisualBasic.CompilerServices.Conversions.ToChar(InputString))), "Y", false) == 0;
+                do
+                {
+                    MyRecord.ID = Microsoft.VisualBasic.CompilerServices.Conversions.ToInteger(Microsoft.VisualBasic.Interaction.InputBox("请输入编号"));
+                    MyRecord.Name = Microsoft.VisualBasic.Interaction.InputBox("请输入姓名");
+                    Microsoft.VisualBasic.FileSystem.FilePut(1, MyRecord);
+                    InputString = Microsoft.VisualBasic.Interaction.InputBox("继续输入吗？（Y/N）");
+                    trueY = Microsoft.VisualBasic.CompilerServices.StringType.StrCmp(Microsoft.VisualBasic.CompilerServices.Conversions.ToString(Microsoft.VisualBasic.Strings.UCase(Microsoft.VisualBasic.CompilerServices.Conversions.ToChar(InputString))), "Y", false) == 0;
+                }
+                while (trueY);
             }
-            while (trueY);
-            Microsoft.VisualBasic.FileSystem.FileClose(1);
+            finally
+            {
+                // A cancelled or non-numeric entry throws; file 1 is closed all the same.
+                Microsoft.VisualBasic.FileSystem.FileClose(1);
+            }
         }
 
         private void Button2_Click(object sender, System.EventArgs e)
@@ -195,16 +205,22 @@ namespace ex0911
             string OutputString = null;
             const string NewString = "\r\n";
             Microsoft.VisualBasic.FileSystem.FileOpen(1, "d:\\bfile.txt", Microsoft.VisualBasic.OpenMode.Binary);
-            while (!Microsoft.VisualBasic.FileSystem.EOF(1))
+            try
             {
-                ValueType record = MyRecord;
-                Microsoft.VisualBasic.FileSystem.FileGet(1, ref record);
-                MyRecord = record == null ? new person() : (person)record;
-                OutputString = OutputString + MyRecord.ID + " " + MyRecord.Name + NewString;
-            }
+                while (!Microsoft.VisualBasic.FileSystem.EOF(1))
+                {
+                    ValueType record = MyRecord;
+                    Microsoft.VisualBasic.FileSystem.FileGet(1, ref record);
+                    MyRecord = record == null ? new person() : (person)record;
+                    OutputString = OutputString + MyRecord.ID + " " + MyRecord.Name + NewString;
+                }
 
-            TextBox1.Text = OutputString;
-            Microsoft.VisualBasic.FileSystem.FileClose(1);
+                TextBox1.Text = OutputString;
+            }
+            finally
+            {
+                Microsoft.VisualBasic.FileSystem.FileClose(1);
+            }
         }
 
         private void Button3_Click(object sender, System.EventArgs e)
