@@ -89,6 +89,8 @@ Public Class Form1
         recordvar.Age = InputBox("职工年龄：")
         recordvar.Salary = InputBox("职工工资：")
         Dim rcdnum As Long = InputBox("请输入需要代换的记录号")
+        ' As with deleting, numbers outside 1..recordnumber leave the file unchanged.
+        If rcdnum < 1 Or rcdnum > recordnumber Then Exit Sub
         FilePut(1, recordvar, rcdnum)
     End Sub
 
@@ -96,14 +98,19 @@ Public Class Form1
     Public Sub deleterec(ByRef position As Integer)
         ' Numbers outside 1..recordnumber leave the file unchanged.
         If position < 1 Or position > recordnumber Then Exit Sub
-        ' Each later record is copied one slot down; only recordnumber shrinks, not the file
-        ' length.
+        ' Each later record is copied one slot down.
         While position < recordnumber
             FileGet(1, recordvar, position + 1)
             FilePut(1, recordvar, position)
             position += 1
         End While
         recordnumber -= 1
+        ' The last slot is cut off the file, so the next start's count from LOF leaves it out.
+        FileClose(1)
+        Using file As New IO.FileStream("d:\temp\employee.txt", IO.FileMode.Open)
+            file.SetLength(recordnumber * recLen)
+        End Using
+        FileOpen(1, "d:\temp\employee.txt", OpenMode.Random, OpenAccess.ReadWrite, OpenShare.Default, recLen)
     End Sub
 
     Private Sub Form1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Click
@@ -124,23 +131,28 @@ Public Class Form1
         strdisplay = strdisplay + "            0.退出程序"
         strdisplay = strdisplay + crlf + crlf + "请输入数字选择："
         strdisplay = strdisplay + crlf
-        While True
-            Select Case CInt(InputBox(strdisplay, "随机文件存取"))
-                Case 0
-                    FileClose(1)
-                    End
-                Case 1
-                    File_Write()
-                Case 2
-                    File_read1()
-                Case 3
-                    File_read2()
-                Case 4
-                    rec_replace()
-                Case 5
-                    index = CInt(InputBox("请输入要删除的记录的记录号"))
-                    deleterec(index)
-            End Select
-        End While
+        Try
+            While True
+                Select Case CInt(InputBox(strdisplay, "随机文件存取"))
+                    Case 0
+                        FileClose(1)
+                        End
+                    Case 1
+                        File_Write()
+                    Case 2
+                        File_read1()
+                    Case 3
+                        File_read2()
+                    Case 4
+                        rec_replace()
+                    Case 5
+                        index = CInt(InputBox("请输入要删除的记录的记录号"))
+                        deleterec(index)
+                End Select
+            End While
+        Finally
+            ' A cancelled or non-numeric answer throws; file 1 is closed so that the next click can open it.
+            FileClose(1)
+        End Try
     End Sub
 End Class

@@ -23,6 +23,14 @@ Public Class Ex0909Tests
         ClickForm("1", "Zhao", "D", "25", "2500", "N", "4", "Wang", "C", "50", "5000", "1", "5", "2", "2", "0")
     End Sub
 
+    ' Gives the menu a number that is not one (an error), then lists all in a new window and quits.
+    Public Shared Sub ThirdRun()
+        Assert.ThrowsAny(Of Exception)(Sub() ClickForm("x"))
+        ' The next ClickForm adds its own listener again.
+        Trace.Listeners.RemoveAt(Trace.Listeners.Count - 1)
+        ClickForm("2", "0")
+    End Sub
+
     Private Shared Function Records(run As String, dir As String) As String()
         Dim result = Ui.RunInChild(GetType(Ex0909Tests), run, dir)
         Assert.Equal(0, result.Code)
@@ -34,6 +42,7 @@ Public Class Ex0909Tests
         Dim dir = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
         Assert.Equal({"Zhang A 30 3000 1", "Li B 40 4000 2", "Li B 40 4000 2"}, Records(NameOf(FirstRun), dir))
         Assert.Equal({"Wang C 50 5000 1", "Zhao D 25 2500 2"}, Records(NameOf(SecondRun), dir))
+        Assert.Equal({"Wang C 50 5000 1", "Zhao D 25 2500 2"}, Records(NameOf(ThirdRun), dir))
         Directory.Delete(dir, True)
     End Sub
 End Class
