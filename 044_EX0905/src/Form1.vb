@@ -29,16 +29,20 @@ Public Class Form1
         FileOpen(1, "d:\temp\stu_list.txt", OpenMode.Output)    '以输出方式打开文件
         ' Indices run 0 to num, but the loop fills only 1 to num, so element 0 is never used.
         ReDim a(num)
-        For i = 1 To num
-            a(i).stname = InputBox("请输入姓名：")
-            a(i).num = InputBox("请输入学号：")
-            a(i).age = InputBox("请输入年龄：")
-            a(i).addr = InputBox("请输入住址：")
-            Write(1, a(i).stname, a(i).num, a(i).age, a(i).addr)    '写入磁盘文件
-            Write(1, n)                                             '写入回车换行符
-        Next
-        '写结束后必须关闭文件，以确保缓冲区中所有数据写入文件。
-        FileClose(1)            '关闭文件 
+        Try
+            For i = 1 To num
+                a(i).stname = InputBox("请输入姓名：")
+                a(i).num = InputBox("请输入学号：")
+                a(i).age = InputBox("请输入年龄：")
+                a(i).addr = InputBox("请输入住址：")
+                WriteLine(1, a(i).stname, a(i).num, a(i).age, a(i).addr)    '写入磁盘文件和回车换行符
+            Next
+        Finally
+            ' A cancelled or non-numeric number or age throws; the file is closed all the same, so
+            ' the next click can open it.
+            '写结束后必须关闭文件，以确保缓冲区中所有数据写入文件。
+            FileClose(1)            '关闭文件 
+        End Try
         End
     End Sub
 End Class
