@@ -30,13 +30,15 @@ Public Class Form1
 
 
     Private Sub ButtonBackProc_Click(ByVal Sender As System.Object, ByVal e As System.EventArgs) Handles ButtonBackProc.Click
-        ' Each click starts another thread and replaces t1, so the stop button reaches only the
-        ' latest one.
+        ' A thread from an earlier click is stopped before t1 is replaced, so the stop button
+        ' reaches every thread that drives the bar.
+        If t1 IsNot Nothing Then t1.Abort()
         t1 = New System.Threading.Thread(AddressOf BackgroundProcess)
         t1.Start()
     End Sub
 
     Private Sub ButtonForntProc_Click(ByVal Sender As System.Object, ByVal e As System.EventArgs) Handles ButtonForntProc.Click
+        If t2 IsNot Nothing Then t2.Abort()
         t2 = New System.Threading.Thread(AddressOf ReceiveDataProcess)
         t2.Start()
     End Sub
@@ -47,6 +49,12 @@ Public Class Form1
     End Sub
 
     Private Sub ButtonStopReceive_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonStopReceive.Click
+        If t2 IsNot Nothing Then t2.Abort()
+    End Sub
+
+    ' The endless threads are stopped with the window, or they would keep the program running.
+    Private Sub Form1_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+        If t1 IsNot Nothing Then t1.Abort()
         If t2 IsNot Nothing Then t2.Abort()
     End Sub
 

@@ -10,6 +10,8 @@ Public Class Ex1001Tests
         AddHandler Application.ThreadException, onError
         Using form As New ex1001.Form1()
             form.Show()
+            ' The first bar's start is clicked twice; its one stop button still stops it.
+            form.ButtonBackProc.PerformClick()
             form.ButtonBackProc.PerformClick()
             form.ButtonForntProc.PerformClick()
             Try
@@ -33,5 +35,23 @@ Public Class Ex1001Tests
             End Try
         End Using
         Assert.Equal(0, errors)
+    End Sub
+
+    Public Shared Sub CloseWhileRunning()
+        Dim form As New ex1001.Form1()
+        AddHandler form.Shown,
+            Sub()
+                form.ButtonBackProc.PerformClick()
+                form.ButtonForntProc.PerformClick()
+                Ui.Wait(300)
+                form.Close()
+            End Sub
+        Application.Run(form)
+        Console.Write("closed")
+    End Sub
+
+    <Fact>
+    Public Sub ClosingTheWindowStopsTheThreadsAndEndsTheProgram()
+        Assert.Equal((0, "closed"), Ui.RunInChild(GetType(Ex1001Tests), NameOf(CloseWhileRunning)))
     End Sub
 End Class
