@@ -89,6 +89,7 @@ Public Class Form1
         Else
             Me.BindingContext.Item(Addressdetail11, "detail").Position = 0
         End If
+        Me.Close()
     End Sub
 
     Private Sub btnadd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnadd.Click
@@ -122,26 +123,34 @@ Public Class Form1
                 id = txtid.Text
                 sqlprint = "insert into detail(name,birth,email,phone,mobile,bp,address,pc,demo) values(?,?,?,?,?,?,?,?,?)"
                 OleDbConnection1.Open()
-                Dim cmd As New System.Data.OleDb.OleDbCommand(sqlprint, OleDbConnection1)
-                ' OLE DB binds ? placeholders by position, not by name. These calls must follow
-                ' the column order in the SQL text.
-                cmd.Parameters.AddWithValue("name", name)
-                cmd.Parameters.AddWithValue("birth", birth)
-                cmd.Parameters.AddWithValue("email", email)
-                cmd.Parameters.AddWithValue("phone", phone)
-                cmd.Parameters.AddWithValue("mobile", mobile)
-                cmd.Parameters.AddWithValue("bp", bp)
-                cmd.Parameters.AddWithValue("address", address)
-                cmd.Parameters.AddWithValue("pc", pc)
-                cmd.Parameters.AddWithValue("demo", demo)
-                cmd.ExecuteNonQuery()
-                ' Fill adds rows but never removes them, so the table is cleared first. Clearing
-                ' also drops anything the bound text boxes pushed into the current row.
-                Addressdetail11.Clear()
-                Me.OleDbDataAdapter1.Fill(Addressdetail11)
-                ' Count is one past the last index. The binding manager clamps it to the last row.
-                BindingContext.Item(Addressdetail11, "detail").Position = BindingContext.Item(Addressdetail11, "detail").Count
-                OleDbConnection1.Close()
+                Try
+                    Dim cmd As New System.Data.OleDb.OleDbCommand(sqlprint, OleDbConnection1)
+                    ' OLE DB binds ? placeholders by position, not by name. These calls must follow
+                    ' the column order in the SQL text.
+                    cmd.Parameters.AddWithValue("name", name)
+                    cmd.Parameters.AddWithValue("birth", birth)
+                    cmd.Parameters.AddWithValue("email", email)
+                    cmd.Parameters.AddWithValue("phone", phone)
+                    cmd.Parameters.AddWithValue("mobile", mobile)
+                    cmd.Parameters.AddWithValue("bp", bp)
+                    cmd.Parameters.AddWithValue("address", address)
+                    cmd.Parameters.AddWithValue("pc", pc)
+                    cmd.Parameters.AddWithValue("demo", demo)
+                    cmd.ExecuteNonQuery()
+                    ' The refill lists the whole book, as after a search the new row would not be
+                    ' among the results.
+                    Me.OleDbDataAdapter1.SelectCommand.CommandText = "select * from detail"
+                    Me.OleDbDataAdapter1.SelectCommand.Parameters.Clear()
+                    headstr = "该通讯录"
+                    ' Fill adds rows but never removes them, so the table is cleared first. Clearing
+                    ' also drops anything the bound text boxes pushed into the current row.
+                    Addressdetail11.Clear()
+                    Me.OleDbDataAdapter1.Fill(Addressdetail11)
+                    ' Count is one past the last index. The binding manager clamps it to the last row.
+                    BindingContext.Item(Addressdetail11, "detail").Position = BindingContext.Item(Addressdetail11, "detail").Count
+                Finally
+                    OleDbConnection1.Close()
+                End Try
             Else
                 ' Fill opens a closed connection itself and closes it again, so this branch needs
                 ' no Open.
@@ -185,16 +194,18 @@ Public Class Form1
                     Exit Sub
                 End If
 
-                name = Me.txtname.Text & " "
-                birth = Me.txtbirth.Text & " "
-                email = Me.txtemail.Text & " "
-                phone = Me.txtphone.Text & " "
-                mobile = Me.txtmobile.Text & " "
-                bp = Me.txtbp.Text & " "
-                address = Me.txtaddress.Text & " "
-                pc = Me.txtpc.Text & " "
-                demo = Me.txtdemo.Text & " "
+                name = RTrim(Me.txtname.Text) & " "
+                birth = RTrim(Me.txtbirth.Text) & " "
+                email = RTrim(Me.txtemail.Text) & " "
+                phone = RTrim(Me.txtphone.Text) & " "
+                mobile = RTrim(Me.txtmobile.Text) & " "
+                bp = RTrim(Me.txtbp.Text) & " "
+                address = RTrim(Me.txtaddress.Text) & " "
+                pc = RTrim(Me.txtpc.Text) & " "
+                demo = RTrim(Me.txtdemo.Text) & " "
                 id = Me.txtid.Text
+                ' The boxes show the stored text with its one trailing space, which RTrim drops
+                ' before the space is added again.
 
                 sqlprint = "update detail set"
                 sqlprint += " name=?"
@@ -208,24 +219,26 @@ Public Class Form1
                 sqlprint += ",demo=?"
                 sqlprint += " where id=?"
                 OleDbConnection1.Open()
+                Try
+                    Dim cmd As New System.Data.OleDb.OleDbCommand(sqlprint, OleDbConnection1)
+                    cmd.Parameters.AddWithValue("name", name)
+                    cmd.Parameters.AddWithValue("birth", birth)
+                    cmd.Parameters.AddWithValue("email", email)
+                    cmd.Parameters.AddWithValue("phone", phone)
+                    cmd.Parameters.AddWithValue("mobile", mobile)
+                    cmd.Parameters.AddWithValue("bp", bp)
+                    cmd.Parameters.AddWithValue("address", address)
+                    cmd.Parameters.AddWithValue("pc", pc)
+                    cmd.Parameters.AddWithValue("demo", demo)
+                    ' Val returns 0 for text with no leading digits, such as an empty box.
+                    cmd.Parameters.AddWithValue("id", Val(id))
+                    cmd.ExecuteNonQuery()
+                    Me.Addressdetail11.Clear()
 
-                Dim cmd As New System.Data.OleDb.OleDbCommand(sqlprint, OleDbConnection1)
-                cmd.Parameters.AddWithValue("name", name)
-                cmd.Parameters.AddWithValue("birth", birth)
-                cmd.Parameters.AddWithValue("email", email)
-                cmd.Parameters.AddWithValue("phone", phone)
-                cmd.Parameters.AddWithValue("mobile", mobile)
-                cmd.Parameters.AddWithValue("bp", bp)
-                cmd.Parameters.AddWithValue("address", address)
-                cmd.Parameters.AddWithValue("pc", pc)
-                cmd.Parameters.AddWithValue("demo", demo)
-                ' Val returns 0 for text with no leading digits, such as an empty box.
-                cmd.Parameters.AddWithValue("id", Val(id))
-                cmd.ExecuteNonQuery()
-                Me.Addressdetail11.Clear()
-
-                Me.OleDbDataAdapter1.Fill(Me.Addressdetail11)
-                OleDbConnection1.Close()
+                    Me.OleDbDataAdapter1.Fill(Me.Addressdetail11)
+                Finally
+                    OleDbConnection1.Close()
+                End Try
             Else
                 Me.Addressdetail11.Clear()
                 Me.OleDbDataAdapter1.Fill(Me.Addressdetail11)
@@ -297,9 +310,12 @@ Public Class Form1
     End Sub
 
     Private Sub txtname_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtname.MouseEnter
-        ' Hovering over the name box moves focus to the search box, even during editing.
-        txtsname.Focus()
-        txtsname.SelectAll()
+        ' Hovering over the name box moves focus to the search box, but not while a name is typed
+        ' in add or modify.
+        If txtname.ReadOnly Then
+            txtsname.Focus()
+            txtsname.SelectAll()
+        End If
     End Sub
 
     Private Sub btnall_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnall.Click

@@ -173,11 +173,11 @@ Public Class Ex1201Tests
         Dim form = Start()
         form.btnlast.PerformClick()
         form.btnexit.PerformClick()
-        Console.Write(form.lblposition.Text & form.txtname.Text)
+        Console.Write(form.IsDisposed)
     End Sub
 
     <Fact>
-    Public Sub ExitButtonShowsThePositionAndStepsBack()
-        Assert.Equal((0, "该通讯录共3条记录，当前为第3条，id为李四"), Ui.RunInChild(GetType(Ex1201Tests), NameOf(ClickExit), Directory.CreateDirectory("child").FullName))
+    Public Sub ExitButtonClosesTheWindow()
+        Assert.Equal((0, "True"), Ui.RunInChild(GetType(Ex1201Tests), NameOf(ClickExit), Directory.CreateDirectory("child").FullName))
     End Sub
 End Class
