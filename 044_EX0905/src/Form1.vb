@@ -19,9 +19,8 @@ Public Class Form1
     End Structure   '定义学生信息类型
     Dim a() As stu                      '定义学生信息数组
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Dim n As String, x As String, i As Short
+        Dim x As String, i As Short
         Dim num As Short
-        n = vbCrLf
         ' The reply is converted to Short. An empty or non-numeric reply throws, and zero leaves
         ' an empty file.
         num = InputBox("请输入学生人数：")

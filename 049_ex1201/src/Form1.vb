@@ -296,8 +296,8 @@ Public Class Form1
         Dim sqlprint As String
         sqlprint = "select * from detail where name=?"
         OleDbConnection1.Open()
-        ' The shared adapter keeps this text and parameter until the list-all handler resets them.
-        ' The refills in add, modify and delete reuse whatever query was set last.
+        ' The shared adapter keeps this text and parameter until the list-all handler or an add
+        ' resets them. The refills in modify and delete reuse whatever query was set last.
         Me.OleDbDataAdapter1.SelectCommand.CommandText = sqlprint
         ' Without clearing, each search would add another parameter to the single placeholder.
         Me.OleDbDataAdapter1.SelectCommand.Parameters.Clear()
