@@ -30,15 +30,13 @@ Public Class Form1
 	''' <summary>
 	''' Runs on Load, so both prompts appear before the window shows.
 	''' </summary>
-	Private Sub Form1_click(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+	Private Sub Form1_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
 		Dim len As Single
 		' Val gives 0 for non-numeric or cancelled input, making the area 0.
 		len = CSng(Val(InputBox("What is the length?")))
-		len = CSng(Val(len))
 
 		Dim wid As Single
 		wid = CSng(Val(InputBox("What is the width?")))
-		wid = CSng(Val(wid))
 		Recarea(len, wid)
 	End Sub 'Form1_Load
 End Class
