@@ -89,13 +89,7 @@ namespace ex0809
 			}
 			set
 			{
-				if (_RichTextBox1 != null)
-				{
-				}
 				_RichTextBox1 = value;
-				if (_RichTextBox1 != null)
-				{
-				}
 			}
 		}
 		
@@ -107,13 +101,7 @@ namespace ex0809
 			}
 			set
 			{
-				if (_ImageList1 != null)
-				{
-				}
 				_ImageList1 = value;
-				if (_ImageList1 != null)
-				{
-				}
 			}
 		}
 		
@@ -125,13 +113,7 @@ namespace ex0809
 			}
 			set
 			{
-				if (_tbie != null)
-				{
-				}
 				_tbie = value;
-				if (_tbie != null)
-				{
-				}
 			}
 		}
 		
@@ -143,13 +125,7 @@ namespace ex0809
 			}
 			set
 			{
-				if (_tbtime != null)
-				{
-				}
 				_tbtime = value;
-				if (_tbtime != null)
-				{
-				}
 			}
 		}
 		
@@ -161,13 +137,7 @@ namespace ex0809
 			}
 			set
 			{
-				if (_tbopen != null)
-				{
-				}
 				_tbopen = value;
-				if (_tbopen != null)
-				{
-				}
 			}
 		}
 		
@@ -179,13 +149,7 @@ namespace ex0809
 			}
 			set
 			{
-				if (_tbbox != null)
-				{
-				}
 				_tbbox = value;
-				if (_tbbox != null)
-				{
-				}
 			}
 		}
 		
@@ -197,13 +161,7 @@ namespace ex0809
 			}
 			set
 			{
-				if (_tbnew != null)
-				{
-				}
 				_tbnew = value;
-				if (_tbnew != null)
-				{
-				}
 			}
 		}
 		
@@ -215,13 +173,7 @@ namespace ex0809
 			}
 			set
 			{
-				if (_tbcut != null)
-				{
-				}
 				_tbcut = value;
-				if (_tbcut != null)
-				{
-				}
 			}
 		}
 		
@@ -257,13 +209,7 @@ namespace ex0809
 			}
 			set
 			{
-				if (_StatusBar1 != null)
-				{
-				}
 				_StatusBar1 = value;
-				if (_StatusBar1 != null)
-				{
-				}
 			}
 		}
 		
@@ -275,13 +221,7 @@ namespace ex0809
 			}
 			set
 			{
-				if (_StatusBarPanel1 != null)
-				{
-				}
 				_StatusBarPanel1 = value;
-				if (_StatusBarPanel1 != null)
-				{
-				}
 			}
 		}
 		
@@ -293,13 +233,7 @@ namespace ex0809
 			}
 			set
 			{
-				if (_StpnlTime != null)
-				{
-				}
 				_StpnlTime = value;
-				if (_StpnlTime != null)
-				{
-				}
 			}
 		}
 		

@@ -57,13 +57,7 @@ namespace ex0711
             [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             set
             {
-                if (_Label1 is not null)
-                {
-                }
                 _Label1 = value;
-                if (_Label1 is not null)
-                {
-                }
             }
         }
 

@@ -76,13 +76,7 @@ public class Form1 : Form
         [MethodImpl(MethodImplOptions.Synchronized)]
         set
         {
-            if (_TextBox2 != null)
-            {
-            }
             _TextBox2 = value;
-            if (_TextBox2 != null)
-            {
-            }
         }
     }
 
@@ -101,13 +95,7 @@ public class Form1 : Form
         [MethodImpl(MethodImplOptions.Synchronized)]
         set
         {
-            if (_TextBox1 != null)
-            {
-            }
             _TextBox1 = value;
-            if (_TextBox1 != null)
-            {
-            }
         }
     }
 
@@ -120,13 +108,7 @@ public class Form1 : Form
         [MethodImpl(MethodImplOptions.Synchronized)]
         set
         {
-            if (_Label1 != null)
-            {
-            }
             _Label1 = value;
-            if (_Label1 != null)
-            {
-            }
         }
     }
 
@@ -156,13 +138,7 @@ public class Form1 : Form
         [MethodImpl(MethodImplOptions.Synchronized)]
         set
         {
-            if (_TextBox3 != null)
-            {
-            }
             _TextBox3 = value;
-            if (_TextBox3 != null)
-            {
-            }
         }
     }
 

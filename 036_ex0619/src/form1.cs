@@ -21,13 +21,7 @@ namespace ex0619
 			[MethodImpl(MethodImplOptions.Synchronized)]
 			set
 			{
-				if ((this._TextBox1 != null))
-				{
-				}
 				this._TextBox1 = value;
-				if ((this._TextBox1 != null))
-				{
-				}
 			}
 		}
 		
@@ -44,13 +38,7 @@ namespace ex0619
                 [MethodImpl(MethodImplOptions.Synchronized)]
                 set
                 {
-                    if ((this._Label1 != null))
-                    {
-                    }
                     this._Label1 = value;
-                    if ((this._Label1 != null))
-                    {
-                    }
                 }
             }
             /// <summary>

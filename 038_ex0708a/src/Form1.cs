@@ -99,17 +99,11 @@ namespace ex0708a
       {
         return _CheckedListBox1;
       }
-      // The setter is marked Synchronized, so assignments lock on the form instance. The empty
-      // null checks around the store have no effect.
+      // The setter is marked Synchronized, so assignments lock on the form instance.
       [MethodImpl(MethodImplOptions.Synchronized)] 
       set
       {
-        if (_CheckedListBox1!=null){
-          }
-
         _CheckedListBox1 = value;
-        if (_CheckedListBox1!=null){
-          }
         }
     }
   }

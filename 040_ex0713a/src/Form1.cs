@@ -56,13 +56,7 @@ namespace ex0713a
             [MethodImpl(MethodImplOptions.Synchronized)]
             set
             {
-                if (_Label1 != null)
-                {
-                }
                 _Label1 = value;
-                if (_Label1 != null)
-                {
-                }
             }
         }
 
