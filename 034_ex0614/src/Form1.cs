@@ -11,20 +11,6 @@ namespace ex0614;
 
 public class Form1 : Form
 {
-    private string strInput;
-
-    private string Code;
-
-    private string Record;
-
-    private string c;
-
-    private int i;
-
-    private int length;
-
-    private int iAsc;
-
     private IContainer components;
 
     [AccessedThroughProperty("Button2")]
@@ -185,81 +171,51 @@ public class Form1 : Form
         TextBox2 = new System.Windows.Forms.TextBox();
         TextBox3 = new System.Windows.Forms.TextBox();
         SuspendLayout();
-        System.Windows.Forms.Label label = Label1;
-        System.Drawing.Point location = new System.Drawing.Point(0, 8);
-        label.Location = location;
+        Label1.Location = new System.Drawing.Point(0, 8);
         Label1.Name = "Label1";
         Label1.TabIndex = 0;
         Label1.Text = "输入字符串";
         Button1.Font = new System.Drawing.Font("宋体", 9f, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, 134);
-        System.Windows.Forms.Button button = Button1;
-        location = new System.Drawing.Point(8, 32);
-        button.Location = location;
+        Button1.Location = new System.Drawing.Point(8, 32);
         Button1.Name = "Button1";
-        System.Windows.Forms.Button button2 = Button1;
-        System.Drawing.Size size = new System.Drawing.Size(48, 23);
-        button2.Size = size;
+        Button1.Size = new System.Drawing.Size(48, 23);
         Button1.TabIndex = 1;
         Button1.Text = "加密";
         Button2.Font = new System.Drawing.Font("宋体", 9f, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, 134);
-        System.Windows.Forms.Button button3 = Button2;
-        location = new System.Drawing.Point(8, 64);
-        button3.Location = location;
+        Button2.Location = new System.Drawing.Point(8, 64);
         Button2.Name = "Button2";
-        System.Windows.Forms.Button button4 = Button2;
-        size = new System.Drawing.Size(48, 23);
-        button4.Size = size;
+        Button2.Size = new System.Drawing.Size(48, 23);
         Button2.TabIndex = 2;
         Button2.Text = "解密";
         Button3.Font = new System.Drawing.Font("宋体", 9f, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, 134);
-        System.Windows.Forms.Button button5 = Button3;
-        location = new System.Drawing.Point(8, 96);
-        button5.Location = location;
+        Button3.Location = new System.Drawing.Point(8, 96);
         Button3.Name = "Button3";
-        System.Windows.Forms.Button button6 = Button3;
-        size = new System.Drawing.Size(48, 23);
-        button6.Size = size;
+        Button3.Size = new System.Drawing.Size(48, 23);
         Button3.TabIndex = 3;
         Button3.Text = "清屏";
         TextBox1.Font = new System.Drawing.Font("宋体", 10.5f, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, 134);
-        System.Windows.Forms.TextBox textBox = TextBox1;
-        location = new System.Drawing.Point(72, 8);
-        textBox.Location = location;
+        TextBox1.Location = new System.Drawing.Point(72, 8);
         TextBox1.Name = "TextBox1";
-        System.Windows.Forms.TextBox textBox2 = TextBox1;
-        size = new System.Drawing.Size(208, 23);
-        textBox2.Size = size;
+        TextBox1.Size = new System.Drawing.Size(208, 23);
         TextBox1.TabIndex = 4;
         TextBox1.Text = "";
         TextBox2.Font = new System.Drawing.Font("宋体", 10.5f, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, 134);
-        System.Windows.Forms.TextBox textBox3 = TextBox2;
-        location = new System.Drawing.Point(72, 40);
-        textBox3.Location = location;
+        TextBox2.Location = new System.Drawing.Point(72, 40);
         TextBox2.Name = "TextBox2";
-        System.Windows.Forms.TextBox textBox4 = TextBox2;
-        size = new System.Drawing.Size(208, 23);
-        textBox4.Size = size;
+        TextBox2.Size = new System.Drawing.Size(208, 23);
         TextBox2.TabIndex = 5;
         TextBox2.Text = "";
         TextBox3.Font = new System.Drawing.Font("宋体", 10.5f, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, 134);
-        System.Windows.Forms.TextBox textBox5 = TextBox3;
-        location = new System.Drawing.Point(72, 72);
-        textBox5.Location = location;
+        TextBox3.Location = new System.Drawing.Point(72, 72);
         TextBox3.Name = "TextBox3";
-        System.Windows.Forms.TextBox textBox6 = TextBox3;
-        size = new System.Drawing.Size(208, 23);
-        textBox6.Size = size;
+        TextBox3.Size = new System.Drawing.Size(208, 23);
         TextBox3.TabIndex = 6;
         TextBox3.Text = "";
-        System.Windows.Forms.Form form = this;
-        size = new System.Drawing.Size(6, 14);
-        form.AutoScaleBaseSize = size;
-        System.Windows.Forms.Form form2 = this;
-        size = new System.Drawing.Size(292, 273);
-        form2.ClientSize = size;
-        ((System.Windows.Forms.Control)this).Controls.AddRange(new System.Windows.Forms.Control[7] { TextBox3, TextBox2, TextBox1, Button3, Button2, Button1, Label1 });
-        ((System.Windows.Forms.Control)this).Name = "Form1";
-        ((System.Windows.Forms.Control)this).Text = "Form1";
+        AutoScaleBaseSize = new System.Drawing.Size(6, 14);
+        ClientSize = new System.Drawing.Size(292, 273);
+        Controls.AddRange(new System.Windows.Forms.Control[7] { TextBox3, TextBox2, TextBox1, Button3, Button2, Button1, Label1 });
+        Name = "Form1";
+        Text = "Form1";
         ResumeLayout(false);
     }
 
@@ -283,36 +239,33 @@ public class Form1 : Form
         // Only trailing spaces are dropped before counting, so leading spaces still count and are
         // copied through. For "ab  " the loop runs twice. Empty or all-space input gives an empty
         // result.
-        int num = Strings.Len(Strings.RTrim(strPut));
+        int length = Strings.Len(Strings.RTrim(strPut));
         string str = "";
-        int num2 = 1;
-        int num3 = num;
         // Mid is 1-based, so i runs from 1 to the trimmed length inclusive.
-        for (int i = num2; i <= num3; i++)
+        for (int i = 1; i <= length; i++)
         {
             string chrPut = Strings.Mid(strPut, i, 1);
-            string stringType = chrPut;
             // The comparison is ordinal (TextCompare false), so only the 26 uppercase ASCII
             // letters take this branch. Lowercase letters fall through to the next test.
-            if (Conversions.ToBoolean(Operators.AndObject(Operators.CompareString(stringType, "A", TextCompare: false) >= 0, Operators.CompareString(stringType, "Z", TextCompare: false) <= 0)))
+            if (Operators.CompareString(chrPut, "A", TextCompare: false) >= 0 && Operators.CompareString(chrPut, "Z", TextCompare: false) <= 0)
             {
                 // Shift forward five places. The checked context would throw on overflow, but the
                 // sum stays between 70 and 95 here.
-                int num4 = checked(Strings.Asc(chrPut) + 5);
+                int shifted = checked(Strings.Asc(chrPut) + 5);
                 // Wrap within the uppercase range. For example 'X' (88) becomes 93, and 93 - 26 =
                 // 67, which is 'C'.
-                if (num4 > Strings.Asc("Z"))
-                    num4 = checked(num4 - 26);
-                str += StringType.FromChar(Strings.Chr(num4));
+                if (shifted > Strings.Asc("Z"))
+                    shifted = checked(shifted - 26);
+                str += Strings.Chr(shifted);
             }
-            else if (Conversions.ToBoolean(Operators.AndObject(Operators.CompareString(stringType, "a", TextCompare: false) >= 0, Operators.CompareString(stringType, "z", TextCompare: false) <= 0)))
+            else if (Operators.CompareString(chrPut, "a", TextCompare: false) >= 0 && Operators.CompareString(chrPut, "z", TextCompare: false) <= 0)
             {
-                int num5 = checked(Strings.Asc(chrPut) + 5);
+                int shifted = checked(Strings.Asc(chrPut) + 5);
                 // 122 is the code of 'z'. For example 'y' (121) becomes 126, and 126 - 26 = 100,
                 // which is 'd'.
-                if (num5 > 122)
-                    num5 = checked(num5 - 26);
-                str += StringType.FromChar(Strings.Chr(num5));
+                if (shifted > 122)
+                    shifted = checked(shifted - 26);
+                str += Strings.Chr(shifted);
             }
             else
             {
