@@ -64,38 +64,28 @@ namespace ex0619
         /// </summary>
         public float trapez(double a, double b, int n)
         {
-            System.Double h;
-            float result;
-            h = (b - a) / n;
+            double h = (b - a) / n;
             // The endpoints carry half weight. The interior points are added at full weight in the
             // loop.
             double S = (Convert.ToDouble(f(a)) + Convert.ToDouble(f(b))) / 2;
             double x;
-            int j = 1;
 
             // Interior points run from j = 1 to n - 1. With n = 1 the loop does not run.
-            int j2 = checked(n - 1);
-
-            for (; j <= j2; j += 1)
+            for (int j = 1; j <= n - 1; j++)
             {
                 // Each x is computed from a rather than by adding h repeatedly, so rounding does
                 // not build up across steps.
-                x = (a + (j * h));
-                S = (S + Convert.ToDouble(f(x)));
+                x = a + j * h;
+                S = S + Convert.ToDouble(f(x));
             }
             // The sum is kept in double and narrowed to float only here, so the shown result has
             // about 7 significant digits.
-            result = ((float)(S * h));
-            return result;
-            
-
+            return (float)(S * h);
         }
 
         public object f(double x)
         {
-            object result;
-            result = (((x * x) * x) + (2 * x) + 5);
-            return result;
+            return x * x * x + 2 * x + 5;
         }
 
         public Form1()
@@ -152,11 +142,10 @@ namespace ex0619
             //
             this.AutoScaleBaseSize = new System.Drawing.Size(6, 14);
             this.ClientSize = new System.Drawing.Size(292, 273);
-            System.Windows.Forms.Control[] __Controls = new System.Windows.Forms.Control[] {
+            this.Controls.AddRange(new System.Windows.Forms.Control[] {
                     Label1,
                     TextBox1
-                };
-            this.Controls.AddRange(__Controls);
+                });
             this.Name = "Form1";
             this.Text = "Form1";
             this.ResumeLayout(false);
@@ -165,7 +154,7 @@ namespace ex0619
 
         private void Form1_Click(object sender, System.EventArgs e)
         {
-            TextBox1.Text = (trapez(1, 3, 30) as IConvertible).ToString();
+            TextBox1.Text = trapez(1, 3, 30).ToString();
         }
     }
 }
