@@ -99,43 +99,37 @@ namespace ex0713a
             {
                 // Every key press counts here, including those after a correct entry or a reset,
                 // and this count is never reset.
-                pressCount += (short)1;
+                pressCount += 1;
                 // The program ends on the twelfth key press; that key is not added to the entry.
                 if (pressCount == 12)
                 {
                     ProjectData.EndApp();
                 }
 
+                keyCount += 1;
+                str = str + e.KeyChar;
+                Label1.Text = Label1.Text + "*";
+                // The lowercased buffer must equal "abcd" exactly, so any extra or wrong key
+                // before the four correct ones keeps it from matching until keyCount reaches 4
+                // and the buffer is cleared.
+                if (StringType.StrCmp(Strings.LCase(str), "abcd", false) == 0)
                 {
-                    keyCount += (short)1;
-                    str = str + StringType.FromChar(e.KeyChar);
-                    Label1.Text = Label1.Text + "*";
-                    // The lowercased buffer must equal "abcd" exactly, so any extra or wrong key
-                    // before the four correct ones keeps it from matching until keyCount reaches 4
-                    // and the buffer is cleared.
-                    if (StringType.StrCmp(Strings.LCase(str), "abcd", false) == 0)
+                    Label1.Text = "";
+                    str = "";
+                    Interaction.MsgBox("口令正确，继续...", MsgBoxStyle.OkOnly, "");
+                    keyCount = 0;
+                    Interaction.MsgBox("Continue......", MsgBoxStyle.OkOnly, "");
+                }
+                else
+                {
+                    // After four characters with no match, the entry is cleared, so each try
+                    // is exactly four keys long.
+                    if (keyCount == 4)
                     {
-                        {
-                            Label1.Text = "";
-                            str = "";
-                            Interaction.MsgBox("口令正确，继续...", MsgBoxStyle.OkOnly, "");
-                            keyCount = (short)0;
-                            Interaction.MsgBox("Continue......", MsgBoxStyle.OkOnly, "");
-                        }
-                    }
-                    else
-                    {
-                        // After four characters with no match, the entry is cleared, so each try
-                        // is exactly four keys long.
-                        if (keyCount == (short)4)
-                        {
-                            {
-                                keyCount = (short)0;
-                                str = "";
-                                Label1.Text = "";
-                                Interaction.MsgBox("口令不对，请重新输入", MsgBoxStyle.OkOnly, "");
-                            }
-                        }
+                        keyCount = 0;
+                        str = "";
+                        Label1.Text = "";
+                        Interaction.MsgBox("口令不对，请重新输入", MsgBoxStyle.OkOnly, "");
                     }
                 }
             }
