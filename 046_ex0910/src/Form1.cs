@@ -246,12 +246,12 @@ namespace ex0910
             ValueType record = recordvar;
             // FileGet fills a boxed ValueType by reference, so the record is boxed here and
             // unboxed afterwards. Record numbers start at 1.
-            FileSystem.FileGet(1, ref record, (long)position);
+            FileSystem.FileGet(1, ref record, position);
             recordvar = record != null ? (RecordType)record : new RecordType();
             TextBox1.Text = recordvar.EmName;
             TextBox2.Text = recordvar.Wunit;
-            TextBox3.Text = Conversions.ToString((int)recordvar.Age);
-            TextBox4.Text = Conversions.ToString((int)recordvar.Salary);
+            TextBox3.Text = Conversions.ToString(recordvar.Age);
+            TextBox4.Text = Conversions.ToString(recordvar.Salary);
         }
 
         private void Button3_Click(object sender, EventArgs e)
@@ -263,7 +263,7 @@ namespace ex0910
             FileSystem.FileOpen(1, "d:\\temp\\employee.txt", OpenMode.Random, OpenAccess.ReadWrite, OpenShare.Default, recLen);
             // For example, a 300-byte file gives 300 / 30 = 10 records. A trailing partial record
             // is rounded, not dropped.
-            recordnumber = checked((long)Math.Round((double)FileSystem.LOF(1) / (double)Strings.Len(recordvar)));
+            recordnumber = checked((long)Math.Round((double)FileSystem.LOF(1) / Strings.Len(recordvar)));
             position = 1;
             display();
         }
@@ -306,7 +306,7 @@ namespace ex0910
             recordvar.Salary = Conversions.ToShort(TextBox4.Text);
             // Overwrites the record at the current position in place; the file length does not
             // change.
-            FileSystem.FilePut(1, (ValueType)recordvar, (long)position);
+            FileSystem.FilePut(1, recordvar, position);
         }
 
         private void Button5_Click(object sender, EventArgs e)
