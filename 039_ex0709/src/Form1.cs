@@ -17,7 +17,6 @@ namespace ex0709
 			Application.Run(new Form1());
 		}
 
-		#region _
 		public Form1()
 		{
 			// Load is attached before InitializeComponent runs, but it only fires when the form is
@@ -372,7 +371,6 @@ namespace ex0709
             // This ends the whole application, not just this form.
             Microsoft.VisualBasic.CompilerServices.ProjectData.EndApp();
 		}
-		#endregion
 		#endregion
 	}
 }
