@@ -39,7 +39,7 @@ namespace quatedex
     	}
 		private void Form1_Load(object sender, System.EventArgs e)
 		{
-			int n,m,max,i;
+			int n,max,i;
 			n =Microsoft.VisualBasic.CompilerServices.IntegerType.FromString(Microsoft.VisualBasic.Interaction.InputBox("请输入一个正整数(n>=3)","","",-1,-1));
 			// Divisors above the square root pair with one below it, so testing up to the floor of
 			// the root is enough; for n=29, max is 5.
