@@ -8,7 +8,7 @@ Public Class Form1
         RWid = Val(InputBox("What is the width?"))
 
         ' Recarea returns the area through its ByRef third argument.
-        Call Recarea(Rlen, Rwid, Total)
+        Call Recarea(RLen, RWid, Total)
         Debug.WriteLine("Total Area is" & Str(Total))
 
     End Sub
