@@ -82,10 +82,9 @@ namespace ex0908
 			FileSystem.FileOpen (1, "d:\\temp\\smtext1.txt", OpenMode.Input, OpenAccess.Default, OpenShare.Default, -1);
 			while (!FileSystem.EOF (1))
 			{
-				var text = FileSystem.LineInput(1);
 				// LineInput strips the line break, so one is added back; the text always ends with
 				// "\r\n", even after the last line.
-				str = str + text + "\r\n";
+				str = str + FileSystem.LineInput(1) + "\r\n";
 			}
 			TextBox1.Text = str;
 			FileSystem.FileClose(1);
