@@ -28,13 +28,13 @@ namespace ex0501
 			}
 			// Float division keeps the fractional average, e.g. a total of 725 gives 72.5.
 			sum = sum / 10;
-			int slowerCount = 0;
+			int higherCount = 0;
 			for (int i = 1; i <= 10; i++)
 				if (scores[i] > sum)
-					slowerCount++;
+					higherCount++;
 			// Average and count are joined with empty strings, so the output runs together, e.g.
 			// average 72.5 and count 4 print as "72.54".
-			System.Diagnostics.Debug.WriteLine(sum.ToString() + "" + slowerCount.ToString() + "");
+			System.Diagnostics.Debug.WriteLine(sum.ToString() + "" + higherCount.ToString() + "");
 		}
 	}
 }
