@@ -19,7 +19,7 @@ Public Class Form1
     End Structure   '定义学生信息类型
     Dim a() As stu                      '定义学生信息数组
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Dim x As String, i As Short
+        Dim i As Short
         Dim num As Short
         ' The reply is converted to Short. An empty or non-numeric reply throws, and zero leaves
         ' an empty file.
