@@ -67,7 +67,6 @@ namespace ex0911
             }
         }
         private person MyRecord;
-        private int RecordNumber;
         public struct person
         {
             public int ID;
